@@ -28,10 +28,14 @@ Public Class Form1
         If System.IO.File.Exists(savePath) Then
             System.IO.File.Delete(savePath)
         End If
-        Dim ur As String = "https://updates.example/files/Egore%20X.exe"
+        Dim ur As String = ConfigurationManager.AppSettings("UpdateUrl")
 
         Using client As New WebClient
-            Await client.DownloadFileTaskAsync(New Uri(ur), savePath)
+            Try
+                Await client.DownloadFileTaskAsync(New Uri(ur), savePath)
+            Catch ex As WebException
+                File.Delete(savePath)
+            End Try
         End Using
 
         If File.Exists(savePath) Then
