@@ -28,11 +28,11 @@ Public Class Form1
         If System.IO.File.Exists(savePath) Then
             System.IO.File.Delete(savePath)
         End If
-        Dim ur As String = ConfigurationManager.AppSettings("UpdateUrl")
+        Dim url As String = ConfigurationManager.AppSettings("UpdateUrl")
 
         Using client As New WebClient
             Try
-                Await client.DownloadFileTaskAsync(New Uri(ur), savePath)
+                Await client.DownloadFileTaskAsync(New Uri(url), savePath)
             Catch ex As WebException
                 File.Delete(savePath)
             End Try
