@@ -26,7 +26,7 @@ Partial Class Form1
         Me.TextBox1 = New System.Windows.Forms.TextBox()
         Me.Label1 = New System.Windows.Forms.Label()
         Me.ProgressBar1 = New System.Windows.Forms.ProgressBar()
-        Me.moLabel = New System.Windows.Forms.Label()
+        Me.speedLabel = New System.Windows.Forms.Label()
         Me.Label2 = New System.Windows.Forms.Label()
         Me.SuspendLayout()
         '
@@ -62,15 +62,15 @@ Partial Class Form1
         Me.ProgressBar1.TabIndex = 3
         Me.ProgressBar1.Visible = False
         '
-        'moLabel
+        'speedLabel
         '
-        Me.moLabel.AutoSize = True
-        Me.moLabel.Location = New System.Drawing.Point(530, 9)
-        Me.moLabel.Name = "moLabel"
-        Me.moLabel.Size = New System.Drawing.Size(31, 15)
-        Me.moLabel.TabIndex = 4
-        Me.moLabel.Text = "NULL"
-        Me.moLabel.Visible = False
+        Me.speedLabel.AutoSize = True
+        Me.speedLabel.Location = New System.Drawing.Point(530, 9)
+        Me.speedLabel.Name = "speedLabel"
+        Me.speedLabel.Size = New System.Drawing.Size(31, 15)
+        Me.speedLabel.TabIndex = 4
+        Me.speedLabel.Text = "NULL"
+        Me.speedLabel.Visible = False
         '
         'Label2
         '
@@ -90,7 +90,7 @@ Partial Class Form1
         Me.BackColor = System.Drawing.Color.FromArgb(CType(CType(15, Byte), Integer), CType(CType(15, Byte), Integer), CType(CType(15, Byte), Integer))
         Me.ClientSize = New System.Drawing.Size(272, 64)
         Me.Controls.Add(Me.Label2)
-        Me.Controls.Add(Me.moLabel)
+        Me.Controls.Add(Me.speedLabel)
         Me.Controls.Add(Me.ProgressBar1)
         Me.Controls.Add(Me.Label1)
         Me.Controls.Add(Me.TextBox1)
@@ -112,6 +112,6 @@ Partial Class Form1
     Friend WithEvents TextBox1 As TextBox
     Friend WithEvents Label1 As Label
     Friend WithEvents ProgressBar1 As ProgressBar
-    Friend WithEvents moLabel As Label
+    Friend WithEvents speedLabel As Label
     Friend WithEvents Label2 As Label
 End Class

@@ -15,7 +15,7 @@ Public Class Form1
         ProgressBar1.Value = e.ProgressPercentage
         Dim time As Date = Date.Parse(e.UserState.ToString)
         Dim speed As Double = e.BytesReceived / 1024 / 1024 / (Date.Now - time).TotalSeconds
-        moLabel.Text = speed.ToString("0.00") & " MB/s"
+        speedLabel.Text = speed.ToString("0.00") & " MB/s"
     End Sub
 
     Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
